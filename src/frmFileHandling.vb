@@ -177,9 +177,8 @@ Public Class frmFileHandling
         sve1.Filter = "FHVB file|*.fhvb|All files|*.txt"
         open1.Filter = filetype
         If Command() <> "" Then
-            ' Drops the first and last characters of the argument, for example the quotes around a
-            ' path that contains spaces.
-            open1.FileName = Mid(Command(), 2, Len(Command()) - 2)
+            ' Takes off the quotes around the path, where there are any.
+            open1.FileName = Command().Trim(""""c)
             getData()
         End If
         ' If a file was opened above, getData has already set these fields from it, so the loaded
@@ -204,14 +203,14 @@ Public Class frmFileHandling
         rdo2.Checked = reader.ReadLine()
         chk1.Checked = reader.ReadLine()
         cbo1.Text = reader.ReadLine()
-        pic1.Width = reader.ReadLine()
-        pictureWidth = pic1.Width
         pic1.Height = reader.ReadLine()
         pictureHeight = pic1.Height
+        pic1.Width = reader.ReadLine()
+        pictureWidth = pic1.Width
         Dim hasPictureText As String = reader.ReadLine()
         If hasPictureText = "True" Then
             pic1.Image = StringToBitmap(reader.ReadLine())
-            hasPicture = True
+            addImage()
         Else
             removeImage()
         End If

@@ -9,9 +9,9 @@ Public Class frmOpenWarning
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        Me.Close()
-        'Call save function and tell it to close the form after it's finished saving
-        frmFileHandling.saveDocument(True)
+        'Save without closing the main form, then open a file as Don't Save does
+        frmFileHandling.saveDocument(False)
+        btnDontSave_Click(sender, e)
     End Sub
 
     Private Sub btnDontSave_Click(sender As Object, e As EventArgs) Handles btnDontSave.Click
