@@ -48,8 +48,7 @@ Public Class frmFileHandling
         If changed = True Then 'if any change was made to the previous file but the file is yet to be saved, show this dialog box to ask whether the user wants to save those changes or not
             frmOpenWarning.Show()
         Else 'Show the dialog box to open a file
-            open1.ShowDialog()
-            If open1.FileName <> "" Then 'if a file has been specified by the user
+            If open1.ShowDialog() = DialogResult.OK AndAlso open1.FileName <> "" Then 'if a file has been specified by the user
                 getData()
             End If
         End If
@@ -124,6 +123,7 @@ Public Class frmFileHandling
         Dim slashPosition, dotPosition As Integer
         slashPosition = filepath.LastIndexOf("\")
         dotPosition = filepath.LastIndexOf(".")
+        If dotPosition <= slashPosition Then dotPosition = filepath.Length 'a name without an extension is kept whole
         ' For "C:\docs\plan.fhvb", slash is at 7 and dot at 12, so Substring(8, 4) gives "plan".
         Return filepath.Substring(slashPosition + 1, dotPosition - slashPosition - 1)
     End Function
@@ -197,27 +197,27 @@ Public Class frmFileHandling
     ''' </summary>
     Public Sub getData()
         'open the selected file and insert the data into the respective places
-        Dim reader As New StreamReader(open1.FileName)
-        txtTextBox.Text = reader.ReadLine()
-        rdo1.Checked = reader.ReadLine()
-        rdo2.Checked = reader.ReadLine()
-        chk1.Checked = reader.ReadLine()
-        cbo1.Text = reader.ReadLine()
-        pic1.Height = reader.ReadLine()
-        pictureHeight = pic1.Height
-        pic1.Width = reader.ReadLine()
-        pictureWidth = pic1.Width
-        Dim hasPictureText As String = reader.ReadLine()
-        If hasPictureText = "True" Then
-            pic1.Image = StringToBitmap(reader.ReadLine())
-            addImage()
-        Else
-            removeImage()
-        End If
-        trackBar.Value = reader.ReadLine()
-        Me.Invalidate(theCircleFill) 'Draws the circle fill
-        Me.Invalidate(theCircleEdge)
-        reader.Close()
+        Using reader As New StreamReader(open1.FileName)
+            txtTextBox.Text = reader.ReadLine()
+            rdo1.Checked = reader.ReadLine()
+            rdo2.Checked = reader.ReadLine()
+            chk1.Checked = reader.ReadLine()
+            cbo1.Text = reader.ReadLine()
+            pic1.Height = reader.ReadLine()
+            pictureHeight = pic1.Height
+            pic1.Width = reader.ReadLine()
+            pictureWidth = pic1.Width
+            Dim hasPictureText As String = reader.ReadLine()
+            If hasPictureText = "True" Then
+                pic1.Image = StringToBitmap(reader.ReadLine())
+                addImage()
+            Else
+                removeImage()
+            End If
+            trackBar.Value = reader.ReadLine()
+            Me.Invalidate(theCircleFill) 'Draws the circle fill
+            Me.Invalidate(theCircleEdge)
+        End Using
 
 
         ' This must come after the control assignments above. Those assignments raise change
@@ -306,6 +306,7 @@ Public Class frmFileHandling
         Try
             If selectedfile <> "" Then
                 Dim sourceFile As Image = Image.FromFile(selectedfile)
+                sourceFile.Dispose()
             Else
                 Return False
             End If
@@ -381,8 +382,7 @@ Public Class frmFileHandling
     End Sub
 
     Private Sub SaveImageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveImageToolStripMenuItem.Click
-        sveImage1.ShowDialog()
-        If sveImage1.FileName <> "" Then
+        If sveImage1.ShowDialog() = DialogResult.OK AndAlso sveImage1.FileName <> "" Then
             pic1.Image.Save(sveImage1.FileName)
         End If
     End Sub

@@ -17,9 +17,8 @@ Public Class frmOpenWarning
     Private Sub btnDontSave_Click(sender As Object, e As EventArgs) Handles btnDontSave.Click
         Me.Close()
         'Show the open dialog box
-        frmFileHandling.open1.ShowDialog()
-        'If the file name if not an empty string then call the get data function to read the data in the file
-        If frmFileHandling.open1.FileName <> "" Then
+        'If the user picked a file and its name is not an empty string then call the get data function to read the data in the file
+        If frmFileHandling.open1.ShowDialog() = DialogResult.OK AndAlso frmFileHandling.open1.FileName <> "" Then
             frmFileHandling.getData()
         End If
     End Sub

@@ -12,6 +12,15 @@ Public Class FileHandlingTests
         control.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {args})
     End Sub
 
+    ' Dialogs are modal; while the action runs, a timer cancels each one by closing the newest open form.
+    Private Shared Sub CancellingDialogs(action As Action)
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub() Application.OpenForms(Application.OpenForms.Count - 1).Close()
+            timer.Start()
+            action()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub EachEditMarksTheTitleAndSaveClearsIt()
         Using form As New frmFileHandling()
@@ -102,6 +111,11 @@ Public Class FileHandlingTests
             Assert.True(Clipboard.ContainsImage())
             Raise(form.pic1, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {dropped}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
             Assert.Equal(New Size(40, 10), form.pic1.Image.Size)
+            ' Save Image, cancelled, leaves the file chosen before as it was.
+            File.Delete(pasted)
+            form.sveImage1.FileName = pasted
+            CancellingDialogs(Sub() form.SaveImageToolStripMenuItem.PerformClick())
+            Assert.False(File.Exists(pasted))
         End Using
     End Sub
 
@@ -131,21 +145,23 @@ Public Class FileHandlingTests
     End Sub
 
     <Fact>
-    Public Sub SaveInTheOpenWarningSavesAndKeepsTheFormOpen()
+    Public Sub TheOpenWarningSavesOrNotAndKeepsTheFormOpen()
         Dim saved = TempFile("before-open.fhvb")
         Dim main = File_Handling_VB.My.Forms.frmFileHandling
         Dim handle = main.Handle
         main.sve1.FileName = saved
         main.txtTextBox.Text = "kept"
         main.OpenToolStripMenuItem.PerformClick()
-        ' The open dialog that follows is modal; the timer cancels it, the newest open form.
-        Using timer As New Timer With {.Interval = 200}
-            AddHandler timer.Tick, Sub() Application.OpenForms(Application.OpenForms.Count - 1).Close()
-            timer.Start()
-            File_Handling_VB.My.Forms.frmOpenWarning.btnSave.PerformClick()
-        End Using
+        CancellingDialogs(Sub() File_Handling_VB.My.Forms.frmOpenWarning.btnSave.PerformClick())
         Assert.Equal("kept", File.ReadAllLines(saved)(0))
         Assert.False(main.IsDisposed)
+        ' Don't Save, then cancelling the open dialog, keeps the edits over the file opened before.
+        main.open1.FileName = saved
+        main.getData()
+        main.txtTextBox.Text = "edited"
+        main.OpenToolStripMenuItem.PerformClick()
+        CancellingDialogs(Sub() File_Handling_VB.My.Forms.frmOpenWarning.btnDontSave.PerformClick())
+        Assert.Equal("edited", main.txtTextBox.Text)
         main.Dispose()
     End Sub
 
