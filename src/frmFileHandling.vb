@@ -79,8 +79,8 @@ Public Class frmFileHandling
         writer.WriteLine(rdo2.Checked)
         writer.WriteLine(chk1.Checked)
         writer.WriteLine(cbo1.Text)
-        writer.WriteLine(CStr(pictureHeight))
-        writer.WriteLine(CStr(pictureWidth))
+        writer.WriteLine(pictureHeight)
+        writer.WriteLine(pictureWidth)
         If hasPicture = True Then
             writer.WriteLine("True")
             ' Base64 text contains no line breaks, so the whole PNG fits on the single line that
@@ -89,7 +89,7 @@ Public Class frmFileHandling
         Else
             writer.WriteLine("False")
         End If
-        writer.WriteLine(CStr(trackBar.Value))
+        writer.WriteLine(trackBar.Value)
         writer.Close()
         ' Replacing Text drops the "*" that changeMade appended.
         Text = getFileName(sve1.FileName)
