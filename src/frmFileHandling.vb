@@ -102,9 +102,7 @@ Public Class frmFileHandling
         Try
             Dim ms As New MemoryStream()
             bmp.Save(ms, Imaging.ImageFormat.Png)
-            Dim byteImage As Byte() = ms.ToArray()
-            Dim SigBase64 As String = Convert.ToBase64String(byteImage)
-            Return SigBase64
+            Return Convert.ToBase64String(ms.ToArray())
         Catch ex As Exception
             ' On failure an empty line is written, and StringToBitmap then returns Nothing when
             ' reading it back.
@@ -233,8 +231,7 @@ Public Class frmFileHandling
         Try
             Dim byteData As Byte() = Convert.FromBase64String(stringImageData)
             Dim ms As New MemoryStream(byteData)
-            Dim bm As New Bitmap(ms)
-            Return bm
+            Return New Bitmap(ms)
         Catch ex As Exception
             Return Nothing
         End Try
