@@ -245,12 +245,12 @@ Public Class frmFileHandling
     Private Sub pic1_DragDrop(sender As Object, e As DragEventArgs) Handles pic1.DragDrop
         Dim box As PictureBox = CType(sender, PictureBox)
         ' Only the first dropped file is used.
-        Dim fileName As String() = e.Data.GetData(DataFormats.FileDrop)
-        If fileName.Length = 0 Then
+        Dim fileNames As String() = e.Data.GetData(DataFormats.FileDrop)
+        If fileNames.Length = 0 Then
             Exit Sub
         End If
         Try
-            box.Image = Image.FromFile(fileName(0))
+            box.Image = Image.FromFile(fileNames(0))
             ' Images larger than the box are scaled down to fit, and smaller ones are shown at
             ' their own size in the centre.
             If box.Image.Height > pictureHeight Or box.Image.Width > pictureWidth Then
